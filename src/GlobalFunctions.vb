@@ -9,21 +9,21 @@ Public Module MyPath '建立路径函数集合
         vPath = New GraphicsPath
         ' Rectangle holds integers, so Rounded * 2 is rounded; with Size 100x50 and Rounded 10 the
         ' corner boxes are 20x20 at (0,0), (80,0), (80,30) and (0,30).
-        Dim vRptFNWH As New Rectangle(0, 0, Rounded * 2, Rounded * 2), '左上角的矩形
-            vRptFPWH As New Rectangle(Size.Width - vRptFNWH.Width, 0, vRptFNWH.Width, vRptFNWH.Height), '右上
-            vRptPNWH As New Rectangle(vRptFPWH.X, Size.Height - vRptFNWH.Height, vRptFNWH.Width, vRptFNWH.Height), '右下
-            vRptPPWH As New Rectangle(vRptFNWH.X, vRptPNWH.Y, vRptFNWH.Width, vRptFNWH.Height) '左下
-        Dim vLineFN() As PointF = {New PointF(Rounded, 0), New PointF(Size.Width - Rounded, 0)}, vLineFP() As PointF = {New PointF(Size.Width, Rounded), New PointF(Size.Width, Size.Height - Rounded)}, vLinePN() As PointF = {New PointF(Size.Width - Rounded, Size.Height), New PointF(Rounded, Size.Height)}, vLinePP() As PointF = {New PointF(0, Size.Height - Rounded), New PointF(0, Rounded)}
+        Dim vRectTopLeft As New Rectangle(0, 0, Rounded * 2, Rounded * 2), '左上角的矩形
+            vRectTopRight As New Rectangle(Size.Width - vRectTopLeft.Width, 0, vRectTopLeft.Width, vRectTopLeft.Height), '右上
+            vRectBottomRight As New Rectangle(vRectTopRight.X, Size.Height - vRectTopLeft.Height, vRectTopLeft.Width, vRectTopLeft.Height), '右下
+            vRectBottomLeft As New Rectangle(vRectTopLeft.X, vRectBottomRight.Y, vRectTopLeft.Width, vRectTopLeft.Height) '左下
+        Dim vLineTop() As PointF = {New PointF(Rounded, 0), New PointF(Size.Width - Rounded, 0)}, vLineRight() As PointF = {New PointF(Size.Width, Rounded), New PointF(Size.Width, Size.Height - Rounded)}, vLineBottom() As PointF = {New PointF(Size.Width - Rounded, Size.Height), New PointF(Rounded, Size.Height)}, vLineLeft() As PointF = {New PointF(0, Size.Height - Rounded), New PointF(0, Rounded)}
         ' The arcs and edges run clockwise from the left side, each joined to the last point,
         ' ending where the first arc starts.
-        vPath.AddArc(vRptFNWH, -180, 90)
-        vPath.AddLines(vLineFN)
-        vPath.AddArc(vRptFPWH, -90, 90)
-        vPath.AddLines(vLineFP)
-        vPath.AddArc(vRptPNWH, 0, 90)
-        vPath.AddLines(vLinePN)
-        vPath.AddArc(vRptPPWH, 90, 90)
-        vPath.AddLines(vLinePP)
+        vPath.AddArc(vRectTopLeft, -180, 90)
+        vPath.AddLines(vLineTop)
+        vPath.AddArc(vRectTopRight, -90, 90)
+        vPath.AddLines(vLineRight)
+        vPath.AddArc(vRectBottomRight, 0, 90)
+        vPath.AddLines(vLineBottom)
+        vPath.AddArc(vRectBottomLeft, 90, 90)
+        vPath.AddLines(vLineLeft)
         Return vPath
     End Function
 End Module
